@@ -140,8 +140,8 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control6() As LiteralControl
             Dim literal As New LiteralControl(vbCrLf &
-                "<script type=""text/javascript"" src=""/App_JScript/jquery-1.12.4.min.js""></script>" & vbCrLf &
-                "<script type=""text/javascript"" src=""/App_JScript/cs_library-8692.min.js""></script>" & vbCrLf)
+                "<script type=""text/javascript"" src=""" & ResolveClientUrl("~/App_JScript/jquery-1.12.4.min.js") & """></script>" & vbCrLf &
+                "<script type=""text/javascript"" src=""" & ResolveClientUrl("~/App_JScript/cs_library-8692.min.js") & """></script>" & vbCrLf)
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 1069, 168, True})
             Return literal
         End Function
@@ -758,7 +758,7 @@ Namespace ASP
             dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             ' Only an exact "V" shows the tick here. A row holding "M" shows a tick in the Modify
             ' column only, so each row ticks at most one of the two columns.
-            target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "Permissions") = "V", "/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
+            target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "Permissions") = "V", "~/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -811,7 +811,7 @@ Namespace ASP
             dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             ' Only an exact "M" shows the tick here; any other value, including "V", empty or
             ' null, shows the spacer.
-            target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "Permissions") = "M", "/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
+            target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "Permissions") = "M", "~/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -979,7 +979,7 @@ Namespace ASP
             Dim target As WebControls.Image = CType(sender, WebControls.Image)
             dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             ' This uses the same "True" string test as 847; only a boolean true shows the tick.
-            target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "OneTimeAccess").ToString() = "True", "/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
+            target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "OneTimeAccess").ToString() = "True", "~/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>

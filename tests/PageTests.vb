@@ -48,6 +48,11 @@ Public Class PageTests
         Assert.Equal({"yes.png", "spacer.gif", "spacer.gif"}, grid.Select(Function(row) row("OneTimeAccessImage")))
         ' Only John Smith has notes: the groups' null and empty notes hide the icon.
         Assert.Equal({"comment.png", Nothing, Nothing}, grid.Select(Function(row) If(row.ContainsKey("AccessNotesImage"), row("AccessNotesImage"), Nothing)))
+        ' Served from a virtual directory, each image and script of the page, the ticks and jQuery among them, stays inside it.
+        Dim deployed As New Uri("http://localhost/app/passwords/shared/viewindividualpermissions.aspx")
+        For Each source As Match In Regex.Matches(page, " src=""([^""]*)""")
+            Assert.StartsWith("/app/", New Uri(deployed, source.Groups(1).Value).AbsolutePath)
+        Next
     End Sub
 
     <Fact>
