@@ -540,8 +540,8 @@ Namespace ASP
             Dim dataItemContainer As Telerik.Web.UI.GridItem
             Dim target As WebControls.Image = CType(sender, WebControls.Image)
             dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            ' A row with empty notes gets the spacer and is hidden at 509. Both lines repeat the
-            ' same test, so a change to when the icon shows must be made in both.
+            ' A row with empty notes gets the spacer and is hidden. Both lines repeat the same
+            ' test, so a change to when the icon shows must be made in both.
             target.ImageUrl = Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(dataItemContainer.DataItem, "AccessNotes").ToString()) Is DBNull.Value Or HttpUtility.HtmlEncode(DataBinder.Eval(dataItemContainer.DataItem, "AccessNotes").ToString()) = "", "~/images/spacer.gif", "~/images/comment.png"), CultureInfo.CurrentCulture)
             target.Visible = CBool(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(dataItemContainer.DataItem, "AccessNotes").ToString()) Is DBNull.Value Or HttpUtility.HtmlEncode(DataBinder.Eval(dataItemContainer.DataItem, "AccessNotes").ToString()) = "", "false", "true"))
         End Sub
@@ -577,8 +577,8 @@ Namespace ASP
             toolTip.TemplateControl = Me
             toolTip.ApplyStyleSheetSkin(Me)
             toolTip.ID = "RadToolTip1"
-            ' This must match the image ID at 496. The lookup happens within the same row, so each
-            ' row's tooltip attaches to that row's notes icon.
+            ' This must match the notes image's ID, set in __BuildControl__control28. The lookup
+            ' happens within the same row, so each row's tooltip attaches to that row's notes icon.
             toolTip.TargetControlID = "AccessNotesImage"
             toolTip.RelativeTo = Telerik.Web.UI.ToolTipRelativeDisplay.Element
             toolTip.Position = Telerik.Web.UI.ToolTipPosition.BottomCenter
@@ -621,7 +621,8 @@ Namespace ASP
             toolTip.TemplateControl = Me
             toolTip.ApplyStyleSheetSkin(Me)
             toolTip.ID = "RadToolTip2"
-            ' This must match the span ID at 475; hovering a row's name shows that row's UserID.
+            ' This must match the span ID set in __BuildControl__control25; hovering a row's name
+            ' shows that row's UserID.
             toolTip.TargetControlID = "UserSecurityGroupSpan"
             toolTip.RelativeTo = Telerik.Web.UI.ToolTipRelativeDisplay.Element
             toolTip.Position = Telerik.Web.UI.ToolTipPosition.BottomCenter
@@ -978,7 +979,8 @@ Namespace ASP
             Dim dataItemContainer As Telerik.Web.UI.GridItem
             Dim target As WebControls.Image = CType(sender, WebControls.Image)
             dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            ' This uses the same "True" string test as 847; only a boolean true shows the tick.
+            ' This uses the same "True" string test as __DataBinding__control53; only a boolean
+            ' true shows the tick.
             target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(dataItemContainer.DataItem, "OneTimeAccess").ToString() = "True", "~/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
         End Sub
 
@@ -1079,7 +1081,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control63(__ctrl As Telerik.Web.UI.GridClientSettings)
             ' Column reordering is off both here and on each column (Reorderable False), so the
-            ' column order fixed at 971 to 982 always holds.
+            ' column order fixed in __BuildControl__control19 always holds.
             __ctrl.AllowColumnsReorder = False
             __ctrl.EnableRowHoverStyle = True
             __BuildControl__control64(__ctrl.Selecting)
