@@ -563,12 +563,10 @@ Namespace ASP
         End Function
 
         Public Sub __DataBind__control31(sender As Object, e As EventArgs)
-            Dim dataItemContainer As Telerik.Web.UI.GridItem
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             ' Me.Eval reads the data item currently being bound, so this only works while the
             ' row's DataBinding runs. The notes text is encoded before it goes into the tooltip.
-            target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("AccessNotes").ToString()), CultureInfo.CurrentCulture))
+            target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("AccessNotes").ToString()))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -609,10 +607,8 @@ Namespace ASP
         End Function
 
         Public Sub __DataBind__control34(sender As Object, e As EventArgs)
-            Dim dataItemContainer As Telerik.Web.UI.GridItem
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("UserID").ToString()), CultureInfo.CurrentCulture))
+            target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("UserID").ToString()))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -707,10 +703,8 @@ Namespace ASP
         End Function
 
         Public Sub __DataBind__control38(sender As Object, e As EventArgs)
-            Dim dataItemContainer As Telerik.Web.UI.GridItem
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            dataItemContainer = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("SiteLocation")), CultureInfo.CurrentCulture))
+            target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("SiteLocation")))
         End Sub
 
         <DebuggerNonUserCode()>
